@@ -35,6 +35,44 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Manual_ShowsTheReadmeInJapanese()
+        Using form As New Form1
+            form.Show()
+            form.説明書ToolStripMenuItem.PerformClick()
+            Dim manual As Form3 = form.OwnedForms.OfType(Of Form3)().Single()
+            Assert.True(manual.Visible)
+            Assert.Contains("悪い　　平均値が110以上", manual.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdviceDoubleClick_OpensAPageOnlyForLinesThatHaveOne()
+        Using form As New Form1
+            form.Show()
+            form.Button1.PerformClick()
+            form.TextBox2.Text = "悪い"
+            form.ListBox2.Items.Clear()
+            form.ListBox2.Items.AddRange({"0", "1", "2", "3", "4"})
+            Assert.Equal(0, DoubleClickLine(form, 0))
+            Assert.Equal(0, DoubleClickLine(form, 1))
+            Assert.Equal(1, DoubleClickLine(form, 2))
+
+            form.TextBox2.Text = "普通"
+            form.ListBox2.Items.Clear()
+            form.ListBox2.Items.AddRange({"2", "3"})
+            Assert.Equal(2, DoubleClickLine(form, 0))
+        End Using
+    End Sub
+
+    ' Selects an advice line and raises the list's DoubleClick as the control does; returns how
+    ' many Form2 windows the form has shown.
+    Private Function DoubleClickLine(form As Form1, line As Integer) As Integer
+        form.ListBox2.SelectedIndex = line
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ListBox2, {EventArgs.Empty})
+        Return form.OwnedForms.OfType(Of Form2)().Count(Function(f) f.Visible)
+    End Function
+
+    <Fact>
     Public Sub Exit_ClosesTheWindow()
         Dim form As New Form1
         form.Show()
