@@ -73,6 +73,51 @@ Public Class Form1Tests
     End Function
 
     <Fact>
+    Public Sub SaveThenOpen_BringsBackTheLastResult()
+        File.Delete("FILE_BACKIMAGE1")
+        File.Delete("FILE_BACKIMAGE2")
+        Using form As New Form1
+            form.Show()
+            form.TextBox1.Text = "平均値　　85.3"
+            form.TextBox2.Text = "普通"
+            form.namesave.PerformClick()
+            form.namesave.PerformClick()
+            Assert.Single(File.ReadAllLines("FILE_BACKIMAGE1"))
+            Assert.Equal(2, File.ReadAllLines("FILE_BACKIMAGE2").Length)
+
+            form.TextBox1.Clear()
+            form.TextBox2.Clear()
+            form.opn.PerformClick()
+            Assert.Equal("平均値　　85.3", form.TextBox1.Text)
+            Assert.Equal("普通", form.TextBox2.Text)
+            Assert.Equal(Now.ToString("yyyy\/MM\/dd") & "  の結果です、", form.ListBox1.Items(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub History_HandsTheHistoryFileToNotepad()
+        ' A notepad.exe of the test's own, first on PATH, writes down what it was given.
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim given As String = Path.Combine(folder, "given")
+        File.WriteAllText(Path.Combine(folder, "notepad.exe"), "#!/bin/sh" & vbLf & "echo ""$@"" > " & given & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(folder, "notepad.exe")).WaitForExit()
+        Dim savedPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & savedPath)
+        Try
+            Using form As New Form1
+                form.hist.PerformClick()
+            End Using
+            For wait As Integer = 1 To 50
+                If File.Exists(given) AndAlso File.ReadAllText(given) <> "" Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal("FILE_BACKIMAGE2", File.ReadAllText(given).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", savedPath)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Exit_ClosesTheWindow()
         Dim form As New Form1
         form.Show()
