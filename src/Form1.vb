@@ -130,6 +130,7 @@ Public Class Form1
 
     '印刷
     Private Sub print_Click(sender As System.Object, e As System.EventArgs) Handles print.Click
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
         PrintDocument1.Print()
     End Sub
 

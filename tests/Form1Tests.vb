@@ -118,6 +118,55 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub PrintPage_ShowsTheAverageAndTheRating()
+        Using form As New Form1
+            Assert.Equal(0, BluePixels(form))
+            form.TextBox1.Text = "平均値　　85.3"
+            Dim average As Integer = BluePixels(form)
+            form.TextBox2.Text = "普通"
+            Assert.True(average > 0 AndAlso BluePixels(form) > average)
+        End Using
+    End Sub
+
+    ' Prints the form's document as the preview does and counts the blue pixels of its page.
+    Private Function BluePixels(form As Form1) As Integer
+        Dim preview As New Printing.PreviewPrintController
+        form.PrintDocument1.PrintController = preview
+        form.PrintDocument1.Print()
+        Dim page As New Bitmap(preview.GetPreviewPageInfo()(0).Image)
+        Dim count As Integer
+        For y As Integer = 0 To page.Height - 1
+            For x As Integer = 0 To page.Width - 1
+                Dim c As Color = page.GetPixel(x, y)
+                If c.B > 200 AndAlso c.R < 100 AndAlso c.G < 100 Then count += 1
+            Next
+        Next
+        Return count
+    End Function
+
+    <Fact>
+    Public Sub PrintAfterPreview_ReachesThePrinter()
+        Using form As New Form1
+            form.Show()
+            AddHandler form.PrintPreviewDialog1.Shown, Sub()
+                                                           Application.DoEvents()
+                                                           form.PrintPreviewDialog1.Close()
+                                                       End Sub
+            form.printpre.PerformClick()
+            Dim before As Integer = PrinterJobs()
+            form.print.PerformClick()
+            Assert.Equal(before + 1, PrinterJobs())
+        End Using
+    End Sub
+
+    Private Function PrinterJobs() As Integer
+        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim jobs As String = lpstat.StandardOutput.ReadToEnd()
+        lpstat.WaitForExit()
+        Return jobs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
+    <Fact>
     Public Sub Exit_ClosesTheWindow()
         Dim form As New Form1
         form.Show()
