@@ -2,7 +2,7 @@ Option Explicit On
 Imports System.IO
 Public Class Form1
 
-    Dim sett() As String
+    Dim sett(5) As String
     Const FILE_BACKIMAGE1 As String = "PC演算処理速度計測ソフト1.txt"
     Const FILE_BACKIMAGE2 As String = "PC演算処理速度計測ソフト2.txt"
     Const READ_MEMO As String = "Readme.txt"
@@ -90,8 +90,17 @@ Public Class Form1
         Dim reader As System.IO.StreamReader
 
         '読み込みテキストファイルの指定
-        reader = New System.IO.StreamReader(Application.StartupPath & "\FILE_BACKIMAGE1")
+        If Not File.Exists("FILE_BACKIMAGE1") Then
+            ListBox1.Items.Add("前回の結果がありません。")
+            Exit Sub
+        End If
+        reader = New System.IO.StreamReader("FILE_BACKIMAGE1")
         Dim reader2To As String = reader.ReadLine
+        If reader2To = "" Then
+            reader.Close()
+            ListBox1.Items.Add("前回の結果がありません。")
+            Exit Sub
+        End If
         ' The fields are read in the saved order: average text, rating, date.
         Dim hyouka() As String = reader2To.Split(","c)
 
@@ -141,6 +150,7 @@ Public Class Form1
     Private Sub PrintDocument1_PrintPage(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim printFont As System.Drawing.Font = New System.Drawing.Font("ＭＳ 明朝", 64, System.Drawing.FontStyle.Bold)
         e.Graphics.DrawString(TextBox1.Text & "  " & TextBox2.Text, printFont, Brushes.Blue, 10, 10)
+        printFont.Dispose()
     End Sub
     Private Sub hist_Click(sender As System.Object, e As System.EventArgs) Handles hist.Click
         System.Diagnostics.Process.Start("notepad.exe", "FILE_BACKIMAGE2")
@@ -197,6 +207,7 @@ Public Class Form1
         Dim fmt2 As New Form3
         fmt2.Owner = Me
         fmt2.TextBox1.Text = sr.ReadToEnd()
+        sr.Close()
         fmt2.Show()
         fmt2.TextBox1.DeselectAll()
     End Sub

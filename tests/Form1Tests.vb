@@ -49,6 +49,10 @@ Public Class Form1Tests
     Public Sub AdviceDoubleClick_OpensAPageOnlyForLinesThatHaveOne()
         Using form As New Form1
             form.Show()
+            ' Before any measurement, as after 開く has set a rating.
+            form.TextBox2.Text = "悪い"
+            Assert.Equal(0, DoubleClickLine(form, -1))
+
             form.Button1.PerformClick()
             form.TextBox2.Text = "悪い"
             form.ListBox2.Items.Clear()
@@ -78,6 +82,12 @@ Public Class Form1Tests
         File.Delete("FILE_BACKIMAGE2")
         Using form As New Form1
             form.Show()
+            form.opn.PerformClick()
+            Assert.Equal("前回の結果がありません。", form.ListBox1.Items(0))
+            File.WriteAllText("FILE_BACKIMAGE1", "")
+            form.opn.PerformClick()
+            Assert.Equal("前回の結果がありません。", form.ListBox1.Items(0))
+
             form.TextBox1.Text = "平均値　　85.3"
             form.TextBox2.Text = "普通"
             form.namesave.PerformClick()
