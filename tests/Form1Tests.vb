@@ -2,6 +2,12 @@
 
 Public Class Form1Tests
 
+    ' The xunit runner first uses a System.Threading.Timer as the process ends, and Mono aborts when
+    ' it starts the timers' thread during shutdown; so the tests start it first.
+    Shared Sub New()
+        Task.Delay(1).Wait()
+    End Sub
+
     <Fact>
     Public Sub Start_OpensTheWindow()
         Using form As New Form1
