@@ -95,14 +95,14 @@ Public Class Form1
             Exit Sub
         End If
         reader = New System.IO.StreamReader("FILE_BACKIMAGE1")
-        Dim reader2To As String = reader.ReadLine
-        If reader2To = "" Then
+        Dim savedLine As String = reader.ReadLine
+        If savedLine = "" Then
             reader.Close()
             ListBox1.Items.Add("前回の結果がありません。")
             Exit Sub
         End If
         ' The fields are read in the saved order: average text, rating, date.
-        Dim hyouka() As String = reader2To.Split(","c)
+        Dim hyouka() As String = savedLine.Split(","c)
 
         TextBox1.Text = hyouka(0)
         TextBox2.Text = hyouka(1)
@@ -204,12 +204,12 @@ Public Class Form1
     Private Sub 説明書ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 説明書ToolStripMenuItem.Click
         ' The readme is decoded as Shift-JIS.
         Dim sr As New System.IO.StreamReader(Application.StartupPath & "\Readme.txt", System.Text.Encoding.GetEncoding("shift-jis"))
-        Dim fmt2 As New Form3
-        fmt2.Owner = Me
-        fmt2.TextBox1.Text = sr.ReadToEnd()
+        Dim fm3 As New Form3
+        fm3.Owner = Me
+        fm3.TextBox1.Text = sr.ReadToEnd()
         sr.Close()
-        fmt2.Show()
-        fmt2.TextBox1.DeselectAll()
+        fm3.Show()
+        fm3.TextBox1.DeselectAll()
     End Sub
 
     Private Sub 制作ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 制作ToolStripMenuItem.Click
