@@ -203,7 +203,7 @@ Public Class Form1
 
     Private Sub 説明書ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 説明書ToolStripMenuItem.Click
         ' The readme is decoded as Shift-JIS.
-        Dim sr As New System.IO.StreamReader(Application.StartupPath & "\Readme.txt", System.Text.Encoding.GetEncoding("shift-jis"))
+        Dim sr As New System.IO.StreamReader(Application.StartupPath & "\" & READ_MEMO, System.Text.Encoding.GetEncoding("shift-jis"))
         Dim fm3 As New Form3
         fm3.Owner = Me
         fm3.TextBox1.Text = sr.ReadToEnd()
